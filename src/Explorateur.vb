@@ -18,7 +18,7 @@ Public Class Explorateur
 		Try
 
 			''''----look for subfolder
-			MySubFolders = IO.Directory.GetDirectories(MyFolderNode.FullPath)
+			MySubFolders = IO.Directory.GetDirectories(MyFolderNode.FullPath.Replace(Path.DirectorySeparatorChar & Path.DirectorySeparatorChar, Path.DirectorySeparatorChar))
 
 			For Each MySubFolder In MySubFolders
 				''''----add current folder
@@ -28,7 +28,7 @@ Public Class Explorateur
 			Next MySubFolder
 
 			''''----look for files (only .dotm)
-			MyFiles = IO.Directory.GetFiles(MyFolderNode.FullPath)
+			MyFiles = IO.Directory.GetFiles(MyFolderNode.FullPath.Replace(Path.DirectorySeparatorChar & Path.DirectorySeparatorChar, Path.DirectorySeparatorChar))
 
 			For Each MyFile As String In MyFiles
 				' The comparison is case-sensitive, so only lower-case .dotm files appear.
@@ -45,7 +45,7 @@ Public Class Explorateur
 	End Sub
 
 	Private Sub MytrView1_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles MytrView1.AfterSelect
-		MyPathLabel.Text = e.Node.FullPath
+		MyPathLabel.Text = e.Node.FullPath.Replace(Path.DirectorySeparatorChar & Path.DirectorySeparatorChar, Path.DirectorySeparatorChar)
 
 	End Sub
 
@@ -54,6 +54,8 @@ Public Class Explorateur
 
 		''''----clean view
 		Me.MytrView1.Nodes.Clear()
+		' Paths use the platform's separator; the doubled one after a drive root is dropped where they are read.
+		Me.MytrView1.PathSeparator = Path.DirectorySeparatorChar
 
 		For Each MyDrive In IO.DriveInfo.GetDrives
 			Dim N As TreeNode = Me.MytrView1.Nodes.Add(MyDrive.Name)

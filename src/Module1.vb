@@ -11,7 +11,7 @@ Module Module1
 
 		' All work happens in the template's own folder. chemin, chemin_extract and nouveauNom
 		' stay set for Traiter_Fichier2.
-		chemin = Path.GetDirectoryName(fichier) & "\"		' le chemin complet deu fichier sélectionné
+		chemin = Path.GetDirectoryName(fichier) & Path.DirectorySeparatorChar		' le chemin complet deu fichier sélectionné
 		chemin_extract = chemin & "extract"				' le chemin du sous repertoire extract
 		' si le répertoire contient déjà un fichier customUI.xml file, le supprimer, on ne s'en sert pas
 		Try
@@ -24,7 +24,7 @@ Module Module1
 			ZipFile.ExtractToDirectory(nouveauNom, chemin_extract)	' on décompresse le zip
 
 			'Si le fichier customUI.xml existe déjà dans l'archive, le supprimer
-			If File.Exists(chemin_extract & "\customUI\customUI.xml") Then My.Computer.FileSystem.DeleteFile(chemin_extract & "\customUI\customUI.xml")
+			If File.Exists(Path.Combine(chemin_extract, "customUI", "customUI.xml")) Then My.Computer.FileSystem.DeleteFile(Path.Combine(chemin_extract, "customUI", "customUI.xml"))
 			My.Computer.FileSystem.DeleteFile(nouveauNom)	' et on supprime le fichier zip puisqu'on a tout décompressé
 		Catch ex As Exception
 			' Any failure above lands here and ends the application, not only a wrong file type.
@@ -48,7 +48,7 @@ Module Module1
 
 		' 1 -> on a déplacer le fichier c customUI dans le dossier \extract\customUI
 		' la première étape est de déplacer le fichier customUI.xml dans le dossier \extract\customUI
-		My.Computer.FileSystem.MoveFile(chemin & "customUI.xml", chemin_extract & "\customUI\customUI.xml")
+		My.Computer.FileSystem.MoveFile(chemin & "customUI.xml", Path.Combine(chemin_extract, "customUI", "customUI.xml"))
 
 		' 2 Re-zipper le dossier \extract dans un fichier zip appeler dotm
 		'		on a déjà convenu du nom du nouveauNom = filename.zip donc on renomme en filename.dotm
