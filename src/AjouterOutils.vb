@@ -29,8 +29,8 @@ Public Class AjouterOutils
                     ' Column 4 is written unquoted and is followed directly by the quoted column
                     ' 5. Column 4 must therefore hold an attribute name together with its equals
                     ' sign. In this branch the id comes straight from column 2, with no nbBouton
-                    ' suffix.
-                    Chaine = "<button id=" & ControlChars.Quote & lignesdt(0)(2) & ControlChars.Quote & " label =" & ControlChars.Quote & lignesdt(0)(3) & ControlChars.Quote & " " & lignesdt(0)(4) & ControlChars.Quote & lignesdt(0)(5) & ControlChars.Quote & " size = " & ControlChars.Quote & "large" & ControlChars.Quote & " onAction=" & ControlChars.Quote & lignesdt(0)(6) & ControlChars.Quote & " "
+                    ' suffix, and column 7 adds its own attributes before the element closes.
+                    Chaine = "<button id=" & ControlChars.Quote & lignesdt(0)(2) & ControlChars.Quote & " label =" & ControlChars.Quote & lignesdt(0)(3) & ControlChars.Quote & " " & lignesdt(0)(4) & ControlChars.Quote & lignesdt(0)(5) & ControlChars.Quote & " size = " & ControlChars.Quote & "large" & ControlChars.Quote & " onAction=" & ControlChars.Quote & lignesdt(0)(6) & ControlChars.Quote & " " & lignesdt(0)(7) & " />"
                 Else
                     If lignesdt(0)(2) = "" Then
                         ' An empty column 2 gives a generated id such as "Bouton3" and no tag.

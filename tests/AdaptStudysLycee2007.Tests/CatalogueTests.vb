@@ -15,6 +15,11 @@ Public Class CatalogueTests
 			Dim erreur = Record.Exception(Sub() XElement.Parse("<group>" & balisage & "</group>"))
 			Assert.True(balisage <> "" AndAlso erreur Is Nothing, $"outil {outil.monNumero} : {erreur?.Message}")
 		Next
+
+		' A plain button whose "plus" column holds extra attributes.
+		table.Rows.Add(900, "0", "Aide", "Aide", "imageMso=", "Help", "aide", "keytip=""A""")
+		Dim bouton = XElement.Parse(CStr(creerOutil.Invoke(outils, {900})))
+		Assert.Equal({"Aide", "A"}, {bouton.@id, bouton.@keytip})
 	End Sub
 
 	<Fact>
