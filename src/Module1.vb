@@ -69,9 +69,7 @@ Module Module1
 
 
 	Private Function Changer_Extension(ByVal filename As String, ByVal [extension] As String) As String
-		Dim value As String = Path.ChangeExtension(filename, [extension])
-
-		Return value
+		Return Path.ChangeExtension(filename, [extension])
 	End Function
 	' Dans Word, pour un ruban donné, les onglets, groupes et boutons...
 	' sont numérotés en comptant à partir de 1... et non 0.
