@@ -15,11 +15,9 @@ Public Class AjouterOutils
     Private Function Creer_Outil(ByVal id As Integer) As String
         'récupère l'outil correspondant dans la table donnée en paramètre
         Dim Chaine As String = ""
-        ' Select filter expression; for id 7 it reads "num = 7".
-        Dim dbuilder As String = "num = " + id.ToString
         ' Only the first matching row is used. An id with no row leaves the array empty, and
         ' lignesdt(0) then throws.
-        Dim lignesdt() As DataRow = table.Select(dbuilder)
+        Dim lignesdt() As DataRow = table.Select("num = " + id.ToString)
         ' Column 1 holds the markup kind. A code with no case here leaves Chaine empty, so the
         ' tool adds nothing to the markup but still uses up an nbBouton value.
         Select Case lignesdt(0)(1)
