@@ -34,7 +34,7 @@ Public Class Explorateur
 				' The comparison is case-sensitive, so only lower-case .dotm files appear.
 				If Path.GetExtension(MyFile) = ".dotm" Then
 					''''----add current file
-					Dim N As TreeNode = MyFolderNode.Nodes.Add(IO.Path.GetFileName(MyFile), IO.Path.GetFileName(MyFile), 2, 2)
+					MyFolderNode.Nodes.Add(IO.Path.GetFileName(MyFile), IO.Path.GetFileName(MyFile), 2, 2)
 				End If
 			Next MyFile
 
