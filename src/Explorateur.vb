@@ -7,18 +7,20 @@ Public Class Explorateur
 		Dim MySubFolders As String()
 		Dim MySubFolder As String
 		Dim MyFiles As String()
+		Dim MyFolderPath As String
 
 		''''----remove the expand node
 		MyFolderNode = e.Node
 		' This removes the "Expand" placeholder, so an expanded node lists only its real contents.
 		MyFolderNode.Nodes.Clear()
+		MyFolderPath = MyFolderNode.FullPath.Replace(Path.DirectorySeparatorChar & Path.DirectorySeparatorChar, Path.DirectorySeparatorChar)
 
 		' Unreadable folders and drives that are not ready throw here. The error is ignored, and
 		' the node stays empty.
 		Try
 
 			''''----look for subfolder
-			MySubFolders = IO.Directory.GetDirectories(MyFolderNode.FullPath.Replace(Path.DirectorySeparatorChar & Path.DirectorySeparatorChar, Path.DirectorySeparatorChar))
+			MySubFolders = IO.Directory.GetDirectories(MyFolderPath)
 
 			For Each MySubFolder In MySubFolders
 				''''----add current folder
@@ -28,7 +30,7 @@ Public Class Explorateur
 			Next MySubFolder
 
 			''''----look for files (only .dotm)
-			MyFiles = IO.Directory.GetFiles(MyFolderNode.FullPath.Replace(Path.DirectorySeparatorChar & Path.DirectorySeparatorChar, Path.DirectorySeparatorChar))
+			MyFiles = IO.Directory.GetFiles(MyFolderPath)
 
 			For Each MyFile As String In MyFiles
 				' The comparison is case-sensitive, so only lower-case .dotm files appear.
